@@ -63,7 +63,7 @@ Public Class Add_Frm
         Next
         ' This path must stay identical to the one in Mr_Btn_Click, which restores this default.
         NzLs_txt.Text = Application.StartupPath & "/se/clock.wma"
-        DateTimePicker1.Text = Format(Now, "yyyy-MM-dd")
+        DateTimePicker1.Value = Today
         Xtcz_com.Text = "关闭系统"
     End Sub
 
@@ -147,7 +147,7 @@ Public Class Add_Frm
         If Jtsj_Rdio.Checked = True Then
             Dim D_time As Date = DateTimePicker1.Value
             ' The clock time is added onto the picker's value, so its time of day must be
-            ' midnight. Load sets the picker from a date-only string, which gives midnight.
+            ' midnight. Load sets the picker to today at midnight.
             nowplay = D_time.AddHours(Val(Hour_com.Text))
             nowplay = nowplay.AddMinutes(Val(min_com.Text))
             nowplay = nowplay.AddSeconds(Val(Sec_com.Text))
@@ -238,22 +238,22 @@ Public Class Add_Frm
             shijian_zxgc = ""
         End If
         Try
-            ' The same Mytables.Item(0) serves the duplicate scan and receives the new row, so it
+            ' The same Mytables(0) serves the duplicate scan and receives the new row, so it
             ' must be loaded before both. Any exception from here through the save shows one
             ' generic message and leaves the form open.
             ClearDataset()
             CreatSQL(Sqlstr, Sqlstr2)
-            For I = 0 To Mytables.Item(0).Rows.Count() - 1
+            For I = 0 To Mytables(0).Rows.Count() - 1
                 ' A row counts as a duplicate only if its first column equals nowplay exactly. Any
                 ' difference in time is accepted as a new task.
-                If Mytables.Item(0).Rows(I).Item(0) = nowplay Then
+                If Mytables(0).Rows(I).Item(0) = nowplay Then
                     MsgBox("此时间事务已添加,请在编辑界面进行修改!", MsgBoxStyle.Information, "提示")
                     Exit Sub
                 End If
             Next
             ' Column positions must match the table layout: time, system action, file, alarm, web
             ' page, note, repeat count, interval.
-            new_row = Mytables.Item(0).NewRow()
+            new_row = Mytables(0).NewRow()
             new_row.Item(0) = nowplay
             new_row.Item(1) = Xtcz_str
             ' Unused actions are stored as "无" rather than left empty. Every field except the
@@ -264,7 +264,7 @@ Public Class Add_Frm
             new_row.Item(5) = Trim(Xsxx_str)
             new_row.Item(6) = times
             new_row.Item(7) = shijian_zxgc
-            Mytables.Item(0).Rows.Add(new_row)
+            Mytables(0).Rows.Add(new_row)
 
             Update_data(Sqlstr2)
         Catch ex As Exception
@@ -398,7 +398,7 @@ Public Class Add_Frm
         If (Val(Hour_com.Text) > 23) Then
             ' Hour overflow moves the picker date forward one day and resets the hour. Through the
             ' carry chain from seconds and minutes, this can change the chosen date.
-            DateTimePicker1.Text = DateTimePicker1.Value.AddDays(1)
+            DateTimePicker1.Value = DateTimePicker1.Value.AddDays(1)
             Hour_com.Text = "0"
         End If
     End Sub

@@ -175,7 +175,7 @@ Public Class Srch_Frm
                            ByVal e As System.EventArgs) Handles Hour_com.TextChanged
         ' The date moves forward one day and the hour restarts at 0.
         If Val(Hour_com.Text) > 23 Then
-            Dt_com.Text = Dt_com.Value.AddDays(1)
+            Dt_com.Value = Dt_com.Value.AddDays(1)
             Hour_com.Text = "0"
         End If
     End Sub
@@ -203,14 +203,14 @@ Public Class Srch_Frm
     Private Sub Hour_com2_TextChanged(ByVal sender As System.Object, _
                         ByVal e As System.EventArgs) Handles Hour_com2.TextChanged
         If Val(Hour_com2.Text) > 23 Then
-            Dt_com2.Text = Dt_com2.Value.AddDays(1)
+            Dt_com2.Value = Dt_com2.Value.AddDays(1)
             Hour_com2.Text = "0"
         End If
     End Sub
     Private Sub Hour_com3_TextChanged(ByVal sender As System.Object, _
                         ByVal e As System.EventArgs) Handles Hour_com3.TextChanged
         If Val(Hour_com3.Text) > 23 Then
-            Dt_com3.Text = Dt_com3.Value.AddDays(1)
+            Dt_com3.Value = Dt_com3.Value.AddDays(1)
             Hour_com3.Text = "0"
         End If
     End Sub
@@ -252,9 +252,9 @@ Public Class Srch_Frm
     End Sub
 
     Private Sub Srch_Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dt_com.Text = Format(Now(), "yyyy-MM-dd")
-        Dt_com2.Text = Format(Now(), "yyyy-MM-dd")
-        Dt_com3.Text = Format(Now(), "yyyy-MM-dd")
+        Dt_com.Value = Today
+        Dt_com2.Value = Today
+        Dt_com3.Value = Today
         Dim i As Integer
         Hour_com.Text = "0"
         Hour_com2.Text = "0"
@@ -313,7 +313,7 @@ Public Class Srch_Frm
                 ' Mytables(0) and the grid binds to Mytables(1).
                 ClearDataset()
                 CreatSQL("select * from 待完成事件表 order by 时间", "待完成事件表")
-                CreatSQL(sql, tbl)
+                CreatSQL(sql, "查询结果表")
                 ' On an empty result the grid keeps its old binding and the method returns here.
                 If Mytables(1).Rows.Count <> 0 Then
                     first_date = Mytables(0).Rows(0).Item(0)

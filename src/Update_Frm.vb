@@ -227,7 +227,7 @@ Public Class Update_Frm
         ' An hour above 23 moves the picker one day forward and resets the hour to 0. Typing 25
         ' gives the next day at hour 0, not 1.
         If Val(Hour_com.Text) > 23 Then
-            DateTimePicker1.Text = DateTimePicker1.Value.AddDays(1)
+            DateTimePicker1.Value = DateTimePicker1.Value.AddDays(1)
             Hour_com.Text = "0"
         End If
     End Sub
@@ -361,7 +361,7 @@ Public Class Update_Frm
         sj = Myrow(0)
         ' Only the date goes into the picker, so its Value is midnight. The time of day lives in
         ' the three combos, which Gx_Btn_Click adds back onto that midnight value.
-        DateTimePicker1.Text = Format(sj, "yyyy-MM-dd")
+        DateTimePicker1.Value = sj.Date
         Hour_com.Text = Format(sj, "HH")
         min_com.Text = Format(sj, "mm")
         Sec_com.Text = Format(sj, "ss")
@@ -461,7 +461,7 @@ Public Class Update_Frm
         If NzLs_txt.Text = "" Or Nzls_check.CheckState = CheckState.Unchecked Then
             wzls = "无"
         Else
-            If System.Text.RegularExpressions.Regex.IsMatch(NzLs_txt.Text, "[a-zA-Z]:\\[^\s]*(.mp3|.wma|.wav|.mdi)$") Then
+            If System.Text.RegularExpressions.Regex.IsMatch(NzLs_txt.Text, "[a-zA-Z]:\\[^\s]*(.mp3|.wma|.wav|.mid)$") Then
                 wzls = NzLs_txt.Text
             Else
                 MsgBox("这不是一个合法的音频路径,请检查" & vbNewLine & "完毕后重新输入到闹钟铃声框里!", MsgBoxStyle.Information, "提示")
@@ -526,7 +526,7 @@ Public Class Update_Frm
                     .Item(6) = i
                     .Item(7) = cfsj
                 End With
-                Update_data("待完成事件表")
+                Update_data("查询结果表")
             Else
                 Dim newrow As DataRow = Mytables(0).NewRow()
                 With newrow
