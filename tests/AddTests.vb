@@ -1,11 +1,16 @@
 Public Class AddTests
     Inherits TestBase
+    Implements IDisposable
 
     Private ReadOnly af As New Add_Frm
 
     Public Sub New()
         af.Show()
         af.DateTimePicker1.Value = Day
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        af.Dispose()
     End Sub
 
     Private Function Save() As List(Of String)
