@@ -19,9 +19,9 @@ Module ConectionModule
             conStr = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & Application.StartupPath & "\data\Mydata.mdb"
             Mydap = New OleDbDataAdapter(sql, conStr)
             Mydap.Fill(Mydataset, tblname)
-            ' The slot is the last table's position, which belongs to this query only when tblname
-            ' is new; filling an existing name adds rows to that table instead.
-            i = Mydataset.Tables.Count - 1
+            ' The slot is tblname's position in the dataset; filling an existing name adds rows to
+            ' that table and keeps its slot.
+            i = Mydataset.Tables.IndexOf(tblname)
             Mytables(i) = Mydataset.Tables(i)
             Mydaps(i) = Mydap
         Catch err As Exception
@@ -36,7 +36,8 @@ Module ConectionModule
     End Sub
 
     Public Sub Update_data(ByVal tblname As String)
-        ' Uses the adapter from the most recent CreatSQL call.
+        ' Uses the adapter that last filled tblname.
+        Mydap = Mydaps(Mydataset.Tables.IndexOf(tblname))
         MyComBd = New OleDbCommandBuilder(Mydap)
         Mydap.UpdateCommand = MyComBd.GetUpdateCommand
         Mydap.DeleteCommand = MyComBd.GetDeleteCommand

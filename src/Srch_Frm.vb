@@ -305,26 +305,25 @@ Public Class Srch_Frm
                     Exit For
                 End If
             Next
-            Dim UF As Update_Frm
-            UF = New Update_Frm
-            UF.ShowDialog()
-            If UF.DialogResult = DialogResult.OK Then
-                ' The pending table is queried before the search, because first_date is read from
-                ' Mytables(0) and the grid binds to Mytables(1).
-                ClearDataset()
-                CreatSQL("select * from 待完成事件表 order by 时间", "待完成事件表")
-                CreatSQL(sql, "查询结果表")
-                ' On an empty result the grid keeps its old binding and the method returns here.
-                If Mytables(1).Rows.Count <> 0 Then
-                    first_date = Mytables(0).Rows(0).Item(0)
-                Else : Exit Sub
+            Using UF As New Update_Frm
+                UF.ShowDialog()
+                If UF.DialogResult = DialogResult.OK Then
+                    Isadd = False
+                    ' The pending table is queried before the search, because first_date is read from
+                    ' Mytables(0) and the grid binds to Mytables(1).
+                    ClearDataset()
+                    CreatSQL("select * from 待完成事件表 order by 时间", "待完成事件表")
+                    CreatSQL(sql, "查询结果表")
+                    ' On an empty result the grid keeps its old binding and the method returns here.
+                    If Mytables(1).Rows.Count <> 0 Then
+                        If Mytables(0).Rows.Count <> 0 Then first_date = Mytables(0).Rows(0).Item(0)
+                    Else : Exit Sub
+                    End If
+                    DataGridView1.DataSource = Mytables(1).DefaultView
+                ElseIf UF.DialogResult = DialogResult.Cancel Then
+                    Isadd = False
                 End If
-                DataGridView1.DataSource = Mytables(1).DefaultView
-                UF.Dispose()
-                Isadd = False
-            ElseIf UF.DialogResult = DialogResult.Cancel Then
-                Isadd = False
-            End If
+            End Using
         Catch ex As Exception
             MsgBox("数据库连接失败!请确保数据库完整性", MsgBoxStyle.Information, "提示")
             Exit Sub

@@ -545,6 +545,9 @@ Public Class Update_Frm
                 MsgBox(Mytables(0).Rows(Mytables(0).Rows.Count - 1).ToString)
             End If
         Catch ex As Exception
+            ' An unsaved new row or edit is undone, so that a retry starts from what is stored.
+            Mytables(0).RejectChanges()
+            Myrow.RejectChanges()
             MsgBox("更新失败,请确认数据库完整性!", MsgBoxStyle.Information, "提示")
             Return
         End Try
