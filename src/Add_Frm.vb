@@ -145,18 +145,16 @@ Public Class Add_Frm
         Dim nowplay As Date
         Dim I As Integer
         If Jtsj_Rdio.Checked = True Then
-            Dim D_time As Date = DateTimePicker1.Value
             ' The clock time is added onto the picker's value, so its time of day must be
             ' midnight. Load sets the picker to today at midnight.
-            nowplay = D_time.AddHours(Val(Hour_com.Text))
+            nowplay = DateTimePicker1.Value.AddHours(Val(Hour_com.Text))
             nowplay = nowplay.AddMinutes(Val(min_com.Text))
             nowplay = nowplay.AddSeconds(Val(Sec_com.Text))
         ElseIf Yhsj_Rdio.Checked = True Then
-            Dim D_time As Date = Now
             ' Larger units are added first. AddMonths clamps to the month's last day, so from 31
             ' January one month gives the end of February, and any days are then counted from
             ' there. Val of an empty box yields 0.
-            nowplay = D_time.AddYears(Val(Yr_com.Text))
+            nowplay = Now.AddYears(Val(Yr_com.Text))
             nowplay = nowplay.AddMonths(Val(Mon_com.Text))
             nowplay = nowplay.AddDays(Val(Dy_com.Text))
             nowplay = nowplay.AddHours(Val(Hour_com2.Text))
@@ -167,7 +165,7 @@ Public Class Add_Frm
             Exit Sub
         End If
         ' In delayed mode a zero delay is always rejected here, because Now can only have moved on
-        ' since D_time was taken.
+        ' since it was read above.
         If nowplay <= Now Then
             MsgBox("该时间已过期,请重新输入!", MsgBoxStyle.Information, "提示")
             Exit Sub

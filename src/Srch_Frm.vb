@@ -26,10 +26,6 @@ Public Class Srch_Frm
                              ByVal e As System.EventArgs) _
                              Handles Cx_Btn.Click
         Dim dt1, dt2 As Date
-        Dim dis1 As String
-        ' The result table gets this name so that Update_data can find it again when a row is
-        ' deleted.
-        dis1 = "查询结果表"
 
         If Wwc_Btn.Checked = True Then
             tbl = "未完成事件表"
@@ -79,7 +75,9 @@ Public Class Srch_Frm
             ' Old rows are cleared before the new query runs, so the grid shows only the latest
             ' search.
             If DataGridView1.RowCount <> 0 Then Mytables(1).Clear()
-            CreatSQL(sql, dis1)
+            ' The result table gets this name so that Update_data can find it again when a row is
+            ' deleted.
+            CreatSQL(sql, "查询结果表")
             DataGridView1.DataSource = Mytables(1).DefaultView
         Catch ex As Exception
             MsgBox("数据连接失败,请确定数据库完整性!", MsgBoxStyle.Information, "提示")

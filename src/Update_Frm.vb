@@ -75,28 +75,28 @@ Public Class Update_Frm
     Private Sub Xtcz_check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Xtcz_check.CheckedChanged
         ' Unchecked converts to 0 and so to False. Checked (1) and Indeterminate (2) both convert
         ' to True.
-        Xtcz_com.Enabled = CInt(Xtcz_check.CheckState)
+        Xtcz_com.Enabled = Xtcz_check.CheckState
 
     End Sub
 
 
     Private Sub Zxwj_check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Zxwj_check.CheckedChanged
-        Panel4.Enabled = CInt(Zxwj_check.CheckState)
+        Panel4.Enabled = Zxwj_check.CheckState
 
     End Sub
 
     Private Sub Nzls_check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Nzls_check.CheckedChanged
-        Panel5.Enabled = CInt(Nzls_check.CheckState)
+        Panel5.Enabled = Nzls_check.CheckState
 
     End Sub
 
     Private Sub Dkwy_check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dkwy_check.CheckedChanged
-        net_txt.Enabled = CInt(Dkwy_check.CheckState)
+        net_txt.Enabled = Dkwy_check.CheckState
 
     End Sub
 
     Private Sub Xsxx_check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Xsxx_check.CheckedChanged
-        Bz_txt.Enabled = CInt(Xsxx_check.CheckState)
+        Bz_txt.Enabled = Xsxx_check.CheckState
     End Sub
 
     Private Sub PathLl_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PathLl_Btn.Click
@@ -131,7 +131,7 @@ Public Class Update_Frm
     Private Sub Mr_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mr_Btn.Click
         ' This path ends in .wma and starts with the drive, so it passes the alarm check in
         ' Gx_Btn_Click.
-        NzLs_txt.Text = Application.StartupPath.ToString & "/se/clock.wma"
+        NzLs_txt.Text = Application.StartupPath & "/se/clock.wma"
     End Sub
 
 
@@ -357,7 +357,6 @@ Public Class Update_Frm
     ''' </summary>
     Private Sub show_data()
         Dim sj As Date
-        Dim Mysjrow As DataRow = Myrow
         sj = Myrow(0)
         ' Only the date goes into the picker, so its Value is midnight. The time of day lives in
         ' the three combos, which Gx_Btn_Click adds back onto that midnight value.
@@ -366,36 +365,36 @@ Public Class Update_Frm
         min_com.Text = Format(sj, "mm")
         Sec_com.Text = Format(sj, "ss")
         Dim sjstr As String
-        If Mysjrow(1) <> "无" Then
+        If Myrow(1) <> "无" Then
             Xtcz_check.CheckState = CheckState.Checked
-            Xtcz_com.Text = Mysjrow(1)
+            Xtcz_com.Text = Myrow(1)
         End If
-        If Mysjrow(2) <> "无" Then
+        If Myrow(2) <> "无" Then
             Zxwj_check.CheckState = CheckState.Checked
-            Path_txt.Text = Mysjrow(2)
+            Path_txt.Text = Myrow(2)
         End If
-        If Mysjrow(3) <> "无" Then
+        If Myrow(3) <> "无" Then
             Nzls_check.CheckState = CheckState.Checked
-            NzLs_txt.Text = Mysjrow(3)
+            NzLs_txt.Text = Myrow(3)
         End If
-        If Mysjrow(4) <> "无" Then
+        If Myrow(4) <> "无" Then
             Dkwy_check.CheckState = CheckState.Checked
-            net_txt.Text = Mysjrow(4)
+            net_txt.Text = Myrow(4)
         End If
-        If Mysjrow(5) <> "无" Then
+        If Myrow(5) <> "无" Then
             Xsxx_check.CheckState = CheckState.Checked
-            Bz_txt.Text = Mysjrow(5)
+            Bz_txt.Text = Myrow(5)
         End If
         ' A count of 0 means no repeat, matching the 0 and empty interval that Gx_Btn_Click
         ' writes.
-        If Mysjrow(6) <> 0 Then
+        If Myrow(6) <> 0 Then
             ' The interval must keep the layout built in Gx_Btn_Click, with all five markers in
             ' order. For example, "0年1月0日2时30分15" gives 0 years, 1 month, 0 days, 2 hours, 30
             ' minutes and 15 seconds. Seconds run to the end of the string because they have no
             ' trailing marker.
-            sjstr = Mysjrow(7).ToString()
+            sjstr = Myrow(7).ToString()
             CheckBox6.CheckState = CheckState.Checked
-            times_com.Value = Mysjrow(6)
+            times_com.Value = Myrow(6)
             Yr_com2.Text = sjstr.Substring(0, sjstr.IndexOf("年"))
             Mon_com2.Text = sjstr.Substring(sjstr.IndexOf("年") + 1, sjstr.IndexOf("月") - sjstr.IndexOf("年") - 1)
             Dy_com2.Text = sjstr.Substring(sjstr.IndexOf("月") + 1, sjstr.IndexOf("日") - sjstr.IndexOf("月") - 1)
@@ -414,17 +413,15 @@ Public Class Update_Frm
     Private Sub Gx_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Gx_Btn.Click
         Dim wyfile, wzls, xtczstr, zxwjpath, wzxsxx, cfsj As String
         Dim i As Integer
-        Dim sj, sj1 As DateTime
+        Dim sj As DateTime
         ' Absolute mode: the picker's midnight plus the combos. For example, 13, 5 and 0 give
         ' 13:05:00 on the picked day.
         If Jtsj_Rdio.Checked = True Then
-            sj1 = DateTimePicker1.Value
-            sj = sj1.AddHours(Val(Hour_com.Text))
+            sj = DateTimePicker1.Value.AddHours(Val(Hour_com.Text))
             sj = sj.AddMinutes(Val(min_com.Text))
             sj = sj.AddSeconds(Val(Sec_com.Text))
         ElseIf Yhsj_Rdio.Checked = True Then
-            sj1 = Now
-            sj = sj1.AddYears(Val(Yr_com.Text))
+            sj = Now.AddYears(Val(Yr_com.Text))
             sj = sj.AddMonths(Val(Mon_com.Text))
             sj = sj.AddDays(Val(Dy_com.Text))
             sj = sj.AddHours(Val(Hour_com2.Text))
