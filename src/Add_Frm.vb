@@ -277,118 +277,118 @@ Public Class Add_Frm
 
     '{{{限制填写
     Private Sub Hour_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Hour_com.KeyPress
-        ' Only digits and backspace (Chr(8)) get through; setting KeyChar to Chr(0) swallows the
+        ' Only digits and backspace get through; setting KeyChar to vbNullChar swallows the
         ' key. Pasted text does not raise KeyPress, and Val later reads only its leading number.
         ' The handlers below repeat this rule.
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Mon_com2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Mon_com2.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
 
     Private Sub Hour_com2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Hour_com2.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Hour_com3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Hour_com3.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Dy_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Dy_com.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Dy_com2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Dy_com2.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub min_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles min_com.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub min_com2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles min_com2.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub min_com3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles min_com3.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Mon_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Mon_com.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Sec_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Sec_com.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Sec_com2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Sec_com2.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Sec_com3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Sec_com3.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub times_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles times_com.KeyPress
-        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = Chr(8) Then
+        If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Then
         Else
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
-            e.KeyChar = Chr(0)
+            e.KeyChar = vbNullChar
         End If
     End Sub
 

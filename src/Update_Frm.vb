@@ -136,88 +136,88 @@ Public Class Update_Frm
 
 
     Private Sub Hour_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Hour_com.KeyPress
-        ' Only digits and backspace, Chr(8), are accepted. Setting KeyChar to vbNullChar discards
+        ' Only digits and backspace are accepted. Setting KeyChar to vbNullChar discards
         ' the key.
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
     Private Sub Mon_com2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Mon_com2.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
     Private Sub Hour_com3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Hour_com3.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Dy_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Dy_com.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
     Private Sub Dy_com2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Dy_com2.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
     Private Sub min_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles min_com.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub min_com2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles min_com2.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub min_com3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles min_com3.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Mon_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Mon_com.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Sec_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Sec_com.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
     Private Sub Sec_com2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Sec_com2.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub Sec_com3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Sec_com3.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
     End Sub
 
     Private Sub times_com_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles times_com.KeyPress
-        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = Chr(8))) Then
+        If Not (((e.KeyChar >= "0") And (e.KeyChar <= "9")) Or (e.KeyChar = ControlChars.Back)) Then
             MsgBox("请输入数字！", MsgBoxStyle.Information, "警告")
             e.KeyChar = vbNullChar
         End If
