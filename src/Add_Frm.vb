@@ -137,7 +137,7 @@ Public Class Add_Frm
 
 
         Dim Sqlstr As String = "select * from 待完成事件表 order by 时间"
-        Dim Sqlstr2 As String = "待完成事件添加表"  '执行挂起的数据表
+        Dim tblname As String = "待完成事件添加表"  '执行挂起的数据表
         Dim times As Integer   '执行次数
         Dim new_row As DataRow
         Dim shijian_zxgc As String
@@ -240,7 +240,7 @@ Public Class Add_Frm
             ' must be loaded before both. Any exception from here through the save shows one
             ' generic message and leaves the form open.
             ClearDataset()
-            CreatSQL(Sqlstr, Sqlstr2)
+            CreatSQL(Sqlstr, tblname)
             For I = 0 To Mytables(0).Rows.Count() - 1
                 ' A row counts as a duplicate only if its first column equals nowplay exactly. Any
                 ' difference in time is accepted as a new task.
@@ -264,7 +264,7 @@ Public Class Add_Frm
             new_row.Item(7) = shijian_zxgc
             Mytables(0).Rows.Add(new_row)
 
-            Update_data(Sqlstr2)
+            Update_data(tblname)
         Catch ex As Exception
             MsgBox("添加失败,请确认数据库完整性!", MsgBoxStyle.Information, "提示")
             Exit Sub

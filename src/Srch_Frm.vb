@@ -1,6 +1,6 @@
 Public Class Srch_Frm
     Dim tbl, sql As String
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, _
+    Private Sub Min_com2_SelectedIndexChanged(ByVal sender As System.Object, _
                                                ByVal e As System.EventArgs) _
                                                Handles Min_com2.SelectedIndexChanged
 
